@@ -162,7 +162,7 @@ Partial Class Form1
         Me.LinkLabel1.TabIndex = 36
         Me.LinkLabel1.TabStop = True
         Me.LinkLabel1.Text = "Play Karaoke"
-        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.LinkLabel1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.LinkLabel1.Visible = False
         '
         'LblReginfo
