@@ -16,6 +16,7 @@ Public Class RegformTests
         Dim shown = Answer(Sub() form.MaterialRaisedButton1.PerformClick(), Sub(d) d.Close())
         Assert.Equal({"Invalid Serial: Invalid serial code! Please double check your email and serial code combination."}, shown)
         Assert.True(DemoMode)
+        Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\VocalRemoverPro\License", "id", Nothing))
         Assert.Null(Registry.GetValue("HKEY_CURRENT_USER\Software\VocalRemoverPro\License", "sn", Nothing))
         Assert.False(form.IsDisposed)
     End Sub

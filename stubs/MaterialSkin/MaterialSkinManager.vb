@@ -24,8 +24,8 @@ End Enum
 ''' shade; the dark, light and accent colours are taken but not used.
 ''' </summary>
 Public Class ColorScheme
-    Public ReadOnly PrimaryColor As Color
-    Public ReadOnly TextColor As Color
+    Friend ReadOnly PrimaryColor As Color
+    Friend ReadOnly TextColor As Color
 
     Public Sub New(primary As Primary, darkPrimary As Primary, lightPrimary As Primary, accent As Accent, textShade As TextShade)
         PrimaryColor = Color.FromArgb(255, Color.FromArgb(primary))
