@@ -176,6 +176,9 @@ Partial Class Form1
         SaveFileDialog1.FileName = "(karaoke) " & filename
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             savelocation = SaveFileDialog1.FileName
+            ' The last ffmpeg pass picks its format from this extension, so the saved file holds
+            ' the type chosen.
+            destmusicpathfinal2 = """" & tmpfolder & "\" & timestamp & "_vrfinal2" & Path.GetExtension(savelocation) & """"
 
             ' These stay disabled until UpdateStatus receives "100" or "Failed".
             MaterialRaisedButton1.Enabled = False

@@ -35,14 +35,15 @@ Public Class Form1Tests
     End Sub
 
     <Fact>
-    Public Sub MakeKaraokeWritesThirtySecondsInDemoMode()
+    Public Sub MakeKaraokeWritesThirtySecondsOfTheChosenTypeInDemoMode()
         Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "karaoke test " & Guid.NewGuid().ToString("N"))).FullName
         Dim music = Path.Combine(folder, "song.mp3")
-        Dim save = Path.Combine(folder, "(karaoke) song.mp3")
+        Dim save = Path.Combine(folder, "(karaoke) song.wav")
         Run("ffmpeg", "-nostdin -loglevel error -f lavfi -i sine=frequency=440:duration=40 -ac 2 """ & music & """")
         Assert.Equal("Karaoke Track Created|True|100|True", MakeKaraoke(music, save))
-        Dim seconds = Double.Parse(Run("ffprobe", "-v error -show_entries format=duration -of csv=p=0 """ & save & """"), CultureInfo.InvariantCulture)
-        Assert.InRange(seconds, 25, 30.1)
+        Dim format = Run("ffprobe", "-v error -show_entries format=format_name,duration -of csv=p=0 """ & save & """").Trim().Split(","c)
+        Assert.Equal("wav", format(0))
+        Assert.InRange(Double.Parse(format(1), CultureInfo.InvariantCulture), 25, 30.1)
         Directory.Delete(folder, True)
     End Sub
 
