@@ -172,7 +172,7 @@ Partial Class Form1
         Dim destmusicpathfinal2 As String = """" & tmpfolder & "\" & timestamp & "_vrfinal2." & extension & """"
         SaveFileDialog1.Title = "Where do you want to save your karaoke?"
         SaveFileDialog1.Filter = "mp3|*.mp3|m4a|*.m4a|wav|*.wav|flac|*.flac|ogg|*.ogg|wma|*.wma"
-        SaveFileDialog1.DefaultExt = "extension"
+        SaveFileDialog1.DefaultExt = extension
         SaveFileDialog1.FileName = "(karaoke) " & filename
         If SaveFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             savelocation = SaveFileDialog1.FileName
