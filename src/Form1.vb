@@ -75,18 +75,22 @@ Partial Class Form1
 
         pProcess.Start()
 
-        ' Standard error is read to its end before standard output is read, and every line is
-        ' discarded.
+        ' Standard error is read on another thread while standard output is read, so neither pipe
+        ' fills up and blocks the child. Every line is discarded.
         Dim readererr As IO.StreamReader = pProcess.StandardError
-        Do
-            Dim w As String = readererr.ReadLine
-        Loop Until readererr.EndOfStream
+        Dim readingerr As Task = Task.Run(
+        Sub()
+            Do
+                Dim w As String = readererr.ReadLine
+            Loop Until readererr.EndOfStream
+        End Sub)
 
         Dim readerout As IO.StreamReader = pProcess.StandardOutput
         Do
             Dim w As String = readerout.ReadLine
 
         Loop Until readerout.EndOfStream
+        readingerr.Wait()
 
         pProcess.WaitForExit()
         pProcess.Close()
