@@ -104,7 +104,7 @@ Partial Class Form1
         Dim skinManager As MaterialSkin.MaterialSkinManager = MaterialSkin.MaterialSkinManager.Instance
         skinManager.AddFormToManage(Me)
         skinManager.Theme = MaterialSkin.MaterialSkinManager.Themes.LIGHT
-        skinManager.ColorScheme = New ColorScheme(CType(2201331, Primary), CType(6600182, Primary), CType(2171169, Primary), CType(4244735, Accent), CType(16777215, TextShade))
+        skinManager.ColorScheme = New ColorScheme(Primary.Blue500, Primary.Blue300, Primary.Grey900, Accent.LightBlue200, TextShade.WHITE)
         gain = 5
         CheckReg()
     End Sub
