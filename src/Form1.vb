@@ -118,10 +118,10 @@ Partial Class Form1
         If CheckKey(CStr(id), CStr(sn)) = True Then
             DemoMode = False
             Panel1.Visible = False
-            ' \ binds tighter than -, so the form shrinks by the whole panel height. With a height
-            ' of 74, Panel2 moves from 203 to 129.
-            Me.Height = Me.Height - Panel1.Height \ 1
-            Panel2.Top = Panel2.Top - Panel1.Height \ 1
+            ' The form shrinks by the whole panel height. With a height of 74, Panel2 moves from 203
+            ' to 129.
+            Me.Height = Me.Height - Panel1.Height
+            Panel2.Top = Panel2.Top - Panel1.Height
             LblReginfo.Text = "Licensed to " & id
 
         Else
@@ -217,7 +217,7 @@ Partial Class Form1
                     Dim pOutput5 = runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpathfinal & "  -i " & sourcemusicpath1 & "  -filter_complex amerge,volume=" & gain & "dB -vn -ab 256k " & If(DemoMode, "-t 30 ", "") & destmusicpathfinal2 & " -y")
                     Me.Invoke(report, "90")
                     ' The quotes are stripped here so FileCopy gets a real file path.
-                    FileCopy(Replace(Replace(destmusicpathfinal2, """", ""), " ", " ").Trim(), savelocation)
+                    FileCopy(Replace(destmusicpathfinal2, """", "").Trim(), savelocation)
                     Me.Invoke(report, "100")
                 Catch ex As Exception
                     ' Also reached when a tool failed and left nothing to copy.
