@@ -81,13 +81,13 @@ Partial Class Form1
         Dim readingerr As Task = Task.Run(
         Sub()
             Do
-                Dim w As String = readererr.ReadLine
+                readererr.ReadLine()
             Loop Until readererr.EndOfStream
         End Sub)
 
         Dim readerout As IO.StreamReader = pProcess.StandardOutput
         Do
-            Dim w As String = readerout.ReadLine
+            readerout.ReadLine()
 
         Loop Until readerout.EndOfStream
         readingerr.Wait()
@@ -195,26 +195,26 @@ Partial Class Form1
                 Try
                     ' The tools must sit next to the executable. Decoding to WAV first means every
                     ' later step reads WAV.
-                    Dim pOutput = runcmd(Application.StartupPath & "\lame2.exe", "--decode " & sourcemusicpath1 & " " & destmusicpath)
+                    runcmd(Application.StartupPath & "\lame2.exe", "--decode " & sourcemusicpath1 & " " & destmusicpath)
                     Me.Invoke(report, "15")
                     ' first ffmpeg pass extract left and right channels
-                    Dim pOutput0 = runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpath & " -af pan=""mono|c0=1.5*c0-0.5*c1"" " & destmusicpathlefttmp & " -y")
+                    runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpath & " -af pan=""mono|c0=1.5*c0-0.5*c1"" " & destmusicpathlefttmp & " -y")
                     Me.Invoke(report, "30")
                     ' When L equals R equals x, both outputs equal x. With only the left channel at 1,
                     ' the outputs are 1.5 and -0.5.
-                    Dim pOutput1 = runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpath & " -af pan=""mono|c0=-0.5*c0+1.5*c1"" " & destmusicpathrighttmp & " -y")
+                    runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpath & " -af pan=""mono|c0=-0.5*c0+1.5*c1"" " & destmusicpathrighttmp & " -y")
                     Me.Invoke(report, "45")
                     ' second ffmpeg pass remove silence from both channels
-                    Dim pOutput2 = runcmd(Application.StartupPath & "\ffmpeg.exe", "  -i " & destmusicpathlefttmp & "   -af silenceremove=1:0:-50dB  " & destmusicpathleft & " -y")
+                    runcmd(Application.StartupPath & "\ffmpeg.exe", "  -i " & destmusicpathlefttmp & "   -af silenceremove=1:0:-50dB  " & destmusicpathleft & " -y")
                     Me.Invoke(report, "55")
-                    Dim pOutput3 = runcmd(Application.StartupPath & "\ffmpeg.exe", "  -i " & destmusicpathrighttmp & "   -af silenceremove=1:0:-50dB  " & destmusicpathright & " -y")
+                    runcmd(Application.StartupPath & "\ffmpeg.exe", "  -i " & destmusicpathrighttmp & "   -af silenceremove=1:0:-50dB  " & destmusicpathright & " -y")
                     Me.Invoke(report, "65")
                     ' merge both channels back to stereo and invert left
-                    Dim pOutput4 = runcmd(Application.StartupPath & "\sox.exe", "-M -v -1 " & destmusicpathleft & " " & destmusicpathright & " " & destmusicpathfinal)
+                    runcmd(Application.StartupPath & "\sox.exe", "-M -v -1 " & destmusicpathleft & " " & destmusicpathright & " " & destmusicpathfinal)
                     Me.Invoke(report, "75")
                     ' amerge combines the processed track with the original source, then the gain is
                     ' applied. -vn drops any picture stream. The demo keeps the first 30 seconds.
-                    Dim pOutput5 = runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpathfinal & "  -i " & sourcemusicpath1 & "  -filter_complex amerge,volume=" & gain & "dB -vn -ab 256k " & If(DemoMode, "-t 30 ", "") & destmusicpathfinal2 & " -y")
+                    runcmd(Application.StartupPath & "\ffmpeg.exe", " -i " & destmusicpathfinal & "  -i " & sourcemusicpath1 & "  -filter_complex amerge,volume=" & gain & "dB -vn -ab 256k " & If(DemoMode, "-t 30 ", "") & destmusicpathfinal2 & " -y")
                     Me.Invoke(report, "90")
                     ' The quotes are stripped here so FileCopy gets a real file path.
                     FileCopy(Replace(destmusicpathfinal2, """", "").Trim(), savelocation)
@@ -269,9 +269,8 @@ Partial Class Form1
 
 
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim URL As String = savelocation
         ' Opens the saved file with its associated program.
-        Process.Start(URL)
+        Process.Start(savelocation)
     End Sub
 
     Private Sub LblReginfo_Click(sender As Object, e As EventArgs) Handles LblReginfo.Click
